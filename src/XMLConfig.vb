@@ -72,7 +72,7 @@ Public Class XMLConfig
         End Try
     End Sub
 
-    Public Property Value(ByVal Key As String) As String
+    Default Public Property Value(ByVal Key As String) As String
         Get
             Dim vueMyView As System.Data.DataView = New System.Data.DataView(_ds.Tables(0))
             Dim iFoundRow As Integer = -1
