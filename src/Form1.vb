@@ -123,6 +123,7 @@ Public Class Form1
             z = DeleteDC(hBitmap)
 
             'need to build a .NET bitmap from the bitmap handle
+            If Not oBackground Is Nothing Then oBackground.Dispose()
             oBackground = Image.FromHbitmap(New System.IntPtr(nSaveBitmap))
 
             'delete the bitmap when done
@@ -130,7 +131,7 @@ Public Class Form1
             ' Names are unique only to the second. MMMM writes the month name in the current
             ' culture.
             szFileName = "Screen" + "_" + Format(Now(), "dd") + "_" + Format(Now, "MMMM") + "_" + Format(Now, "yyyy") + "_" + Format(Now(), "HH") + "_" + Format(Now(), "mm") + "_" + Format(Now(), "ss")
-            oBackground.Save(System.Windows.Forms.Application.StartupPath & "\" & szFileName & ".wmf", System.Drawing.Imaging.ImageFormat.Wmf)
+            oBackground.Save(System.Windows.Forms.Application.StartupPath & "\" & szFileName & ".png", System.Drawing.Imaging.ImageFormat.Png)
             MsgBox("Файл - копия экрана сохранен", MsgBoxStyle.OkOnly, "Создание экранной копии")
 
 
