@@ -35,14 +35,14 @@ Public Class Form1
             (ByVal hdc As Int32, ByVal nIndex As Int32) As Int32
     Private Declare Function SelectObject Lib "GDI32" _
             (ByVal hDC As Integer, ByVal hObject As Integer) As Integer
-    Private Declare Function BitBlt Lib "GDI32" (ByVal srchDC As Integer, _
-            ByVal srcX As Integer, _
-            ByVal srcY As Integer, _
-            ByVal srcW As Integer, _
-            ByVal srcH As Integer, _
-            ByVal desthDC As Integer, _
+    Private Declare Function BitBlt Lib "GDI32" (ByVal desthDC As Integer, _
             ByVal destX As Integer, _
             ByVal destY As Integer, _
+            ByVal destW As Integer, _
+            ByVal destH As Integer, _
+            ByVal srchDC As Integer, _
+            ByVal srcX As Integer, _
+            ByVal srcY As Integer, _
             ByVal op As Integer) As Integer
 
 
@@ -86,7 +86,7 @@ Public Class Form1
         Dim szFileName As String
         Try
             Dim nSaveHDC As Integer
-            Dim hBitmap As Integer
+            Dim nMemHDC As Integer
             Dim nSaveBitmap As Integer
             Dim nOldBitmap As Integer
 
@@ -94,7 +94,7 @@ Public Class Form1
             nSaveHDC = CreateDC("DISPLAY", "", "", "")
 
             'create a compatible DC
-            hBitmap = CreateCompatibleDC(nSaveHDC)
+            nMemHDC = CreateCompatibleDC(nSaveHDC)
 
             'find the height and width of the current form
             FW = Me.Size.Width
@@ -104,23 +104,23 @@ Public Class Form1
             nSaveBitmap = CreateCompatibleBitmap(nSaveHDC, FW, FH)
 
             'select the compatible bitmap
-            nOldBitmap = SelectObject(hBitmap, nSaveBitmap)
+            nOldBitmap = SelectObject(nMemHDC, nSaveBitmap)
 
             'bit block transfer into our compatible memory DC
             Dim z As Integer
             ' This z is a local Integer that shadows the Double field z, so the calculation's z is
-            ' untouched. Despite the declared names, the memory DC is the destination. The screen
-            ' is read at the form's position, so anything covering the window is captured too.
-            z = BitBlt(hBitmap, 0, 0, FW, FH, nSaveHDC, Me.Location.X, Me.Location.Y, SRCCOPY)
+            ' untouched. The screen is read at the form's position, so anything covering the
+            ' window is captured too.
+            z = BitBlt(nMemHDC, 0, 0, FW, FH, nSaveHDC, Me.Location.X, Me.Location.Y, SRCCOPY)
 
             'restore the old bitmap
-            nSaveBitmap = SelectObject(hBitmap, nOldBitmap)
+            nSaveBitmap = SelectObject(nMemHDC, nOldBitmap)
 
             'clean up
             z = DeleteDC(nSaveHDC)
             ' Both DCs are freed here. The bitmap is deleted only after Image.FromHbitmap has used
             ' it, so keep that order.
-            z = DeleteDC(hBitmap)
+            z = DeleteDC(nMemHDC)
 
             'need to build a .NET bitmap from the bitmap handle
             If Not oBackground Is Nothing Then oBackground.Dispose()
