@@ -63,7 +63,6 @@ Public Class Form1
     Private FH As Integer
 
     Dim oBackground As Bitmap
-    Dim keycode As Keys
 
     ''' <summary>
     ''' Fixed en-US number format, so input must use a decimal point and results are written with
@@ -107,20 +106,18 @@ Public Class Form1
             nOldBitmap = SelectObject(nMemHDC, nSaveBitmap)
 
             'bit block transfer into our compatible memory DC
-            Dim z As Integer
-            ' This z is a local Integer that shadows the Double field z, so the calculation's z is
-            ' untouched. The screen is read at the form's position, so anything covering the
-            ' window is captured too.
-            z = BitBlt(nMemHDC, 0, 0, FW, FH, nSaveHDC, Me.Location.X, Me.Location.Y, SRCCOPY)
+            ' The screen is read at the form's position, so anything covering the window is
+            ' captured too.
+            BitBlt(nMemHDC, 0, 0, FW, FH, nSaveHDC, Me.Location.X, Me.Location.Y, SRCCOPY)
 
             'restore the old bitmap
             nSaveBitmap = SelectObject(nMemHDC, nOldBitmap)
 
             'clean up
-            z = DeleteDC(nSaveHDC)
+            DeleteDC(nSaveHDC)
             ' Both DCs are freed here. The bitmap is deleted only after Image.FromHbitmap has used
             ' it, so keep that order.
-            z = DeleteDC(nMemHDC)
+            DeleteDC(nMemHDC)
 
             'need to build a .NET bitmap from the bitmap handle
             If Not oBackground Is Nothing Then oBackground.Dispose()
@@ -229,8 +226,7 @@ Public Class Form1
         Try
 
 
-            keycode = e.KeyCode
-            Select Case keycode
+            Select Case e.KeyCode
                 Case Windows.Forms.Keys.Enter
                     ' Only fills D. The outputs stay stale until Button1 is pressed.
                     L = Convert.ToDouble(TextBox_L.Text, nfi)
@@ -248,8 +244,7 @@ Public Class Form1
         Try
 
 
-            keycode = e.KeyCode
-            Select Case keycode
+            Select Case e.KeyCode
                 Case Windows.Forms.Keys.Enter
                     D = Convert.ToDouble(TextBox_D.Text, nfi)
                     L = Math.PI * D
