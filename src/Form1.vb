@@ -150,14 +150,12 @@ Public Class Form1
             TextBox_Lxx.Text = Lxx.ToString(nfi)
             L3L4 = 1.047 * D + h
             TextBox_L3L4.Text = L3L4.ToString(nfi)
-            ' The factor 0.87*D is repeated in the lines for a and Lb, so all three must change
-            ' together.
             L12 = 0.87 * D
             TextBox_L12.Text = L12.ToString(nfi)
             '------ Все углы в радианах!
             b = (2 * Math.PI / 3) + (2 * Math.PI * h / (Math.PI * D))
             x = (D * Math.Sin(b)) / (2 * Math.Sin((Math.PI - b) / 2))
-            a = Math.Atan(x / (0.87 * D))
+            a = Math.Atan(x / L12)
             ' Shown in degrees, while a stays in radians for the lines below.
             TextBox_A.Text = (a * 180 / Math.PI).ToString(nfi)
 
@@ -169,7 +167,7 @@ Public Class Form1
             liamda = Math.PI - gamma - fi
             y = (Math.Sin(liamda) * (D / 2 - h)) / Math.Sin(gamma)
             z = y / Math.Sin(a)
-            Lb = Math.Sqrt(Math.Pow((0.87 * D), 2) + x ^ 2) - (2 * z)
+            Lb = Math.Sqrt(Math.Pow(L12, 2) + x ^ 2) - (2 * z)
             TextBox_Lb.Text = Lb.ToString(nfi)
             ' Projection of the base onto the pipe axis.
             Lo = Lb * Math.Cos(a)
