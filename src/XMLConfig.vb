@@ -20,7 +20,7 @@ Public Class XMLConfig
 
     Private Sub _New(ByVal LoadXML As YesNoEnum)
         _AppPath = System.Reflection.Assembly.GetExecutingAssembly.Location
-        _ExeName = Dir$(_AppPath, 0)
+        _ExeName = Dir$(_AppPath, FileAttribute.Normal)
         _Name = System.IO.Path.GetFileNameWithoutExtension(_AppPath)
         ' Strips the file name from the assembly location and keeps the trailing separator so
         ' ResetXMLPath can append directly, e.g. C:\App\Tool.exe gives C:\App\ and then
